@@ -40,41 +40,41 @@ Public Class Form1
     Dim isLoopFlag = False
     Dim needNewVerse As Boolean = True
     'Icons and Images
-    Dim ico_yellow_clock As System.Drawing.Icon = New System.Drawing.Icon(app_path & "\icons\yellow_clock.ico")
-    Dim Img_x = System.Drawing.Image.FromFile(app_path & "\icons\x.png")
-    Dim Img_min = System.Drawing.Image.FromFile(app_path & "\icons\min.png")
-    Dim Img_RIGHTARROW = System.Drawing.Image.FromFile(app_path & "\icons\RIGHTARROW.png")
-    Dim Img_LEFTARROW = System.Drawing.Image.FromFile(app_path & "\icons\leftarrow.png")
-    Dim Img_Sett = System.Drawing.Image.FromFile(app_path & "\icons\sett.png")
-    Dim Img_Show_date = System.Drawing.Image.FromFile(app_path & "\icons\showdate.png")
-    Dim Img_Hide_date = System.Drawing.Image.FromFile(app_path & "\icons\hidedate.png")
-    Dim Img_Anthr_vrs = System.Drawing.Image.FromFile(app_path & "\icons\ver.png")
-    Dim Img_alarm_on = System.Drawing.Image.FromFile(app_path & "\icons\on.png")
-    Dim Img_alarm_off = System.Drawing.Image.FromFile(app_path & "\icons\off.png")
+    Dim ico_yellow_clock As System.Drawing.Icon = New System.Drawing.Icon(app_path & "/icons/yellow_clock.ico")
+    Dim Img_x = System.Drawing.Image.FromFile(app_path & "/icons/x.png")
+    Dim Img_min = System.Drawing.Image.FromFile(app_path & "/icons/min.png")
+    Dim Img_RIGHTARROW = System.Drawing.Image.FromFile(app_path & "/icons/RIGHTARROW.png")
+    Dim Img_LEFTARROW = System.Drawing.Image.FromFile(app_path & "/icons/leftarrow.png")
+    Dim Img_Sett = System.Drawing.Image.FromFile(app_path & "/icons/sett.png")
+    Dim Img_Show_date = System.Drawing.Image.FromFile(app_path & "/icons/showdate.png")
+    Dim Img_Hide_date = System.Drawing.Image.FromFile(app_path & "/icons/hidedate.png")
+    Dim Img_Anthr_vrs = System.Drawing.Image.FromFile(app_path & "/icons/ver.png")
+    Dim Img_alarm_on = System.Drawing.Image.FromFile(app_path & "/icons/on.png")
+    Dim Img_alarm_off = System.Drawing.Image.FromFile(app_path & "/icons/off.png")
     Dim strpassword As String = "YOUR_PASSWORD"
-    Dim conStr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & app_path & "\database\verse.aws;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
+    Dim conStr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & app_path & "/database/verse.aws;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
     Dim conn As New OleDbConnection(conStr)
-    Dim Img_Xmas_bg = System.Drawing.Image.FromFile(app_path & "\icons\christmas.gif")
-    Dim Img_Nativ_bg = System.Drawing.Image.FromFile(app_path & "\icons\nativ.gif")
-    Dim Img_Shprd_bg = System.Drawing.Image.FromFile(app_path & "\icons\shepered.png")
-    Dim Img_Angl_bg = System.Drawing.Image.FromFile(app_path & "\icons\angel.png")
-    Dim Img_Knock_bg = System.Drawing.Image.FromFile(app_path & "\icons\knocking.gif")
-    Dim Img_res_bg = System.Drawing.Image.FromFile(app_path & "\icons\resurrection.gif")
-    Dim Img_Date_bg = System.Drawing.Image.FromFile(app_path & "\icons\dateext.gif")
+    Dim Img_Xmas_bg = System.Drawing.Image.FromFile(app_path & "/icons/christmas.gif")
+    Dim Img_Nativ_bg = System.Drawing.Image.FromFile(app_path & "/icons/nativ.gif")
+    Dim Img_Shprd_bg = System.Drawing.Image.FromFile(app_path & "/icons/shepered.png")
+    Dim Img_Angl_bg = System.Drawing.Image.FromFile(app_path & "/icons/angel.png")
+    Dim Img_Knock_bg = System.Drawing.Image.FromFile(app_path & "/icons/knocking.gif")
+    Dim Img_res_bg = System.Drawing.Image.FromFile(app_path & "/icons/resurrection.gif")
+    Dim Img_Date_bg = System.Drawing.Image.FromFile(app_path & "/icons/dateext.gif")
     'Clock Related
-    Dim NUM0 = System.Drawing.Image.FromFile(app_path & "\icons\NUM\0.png")
-    Dim NUM1 = System.Drawing.Image.FromFile(app_path & "\icons\NUM\1.png")
-    Dim NUM2 = System.Drawing.Image.FromFile(app_path & "\icons\NUM\2.png")
-    Dim NUM3 = System.Drawing.Image.FromFile(app_path & "\icons\NUM\3.png")
-    Dim NUM4 = System.Drawing.Image.FromFile(app_path & "\icons\NUM\4.png")
-    Dim NUM5 = System.Drawing.Image.FromFile(app_path & "\icons\NUM\5.png")
-    Dim NUM6 = System.Drawing.Image.FromFile(app_path & "\icons\NUM\6.png")
-    Dim NUM7 = System.Drawing.Image.FromFile(app_path & "\icons\NUM\7.png")
-    Dim NUM8 = System.Drawing.Image.FromFile(app_path & "\icons\NUM\8.png")
-    Dim NUM9 = System.Drawing.Image.FromFile(app_path & "\icons\NUM\9.png")
-    Dim NUM10 = System.Drawing.Image.FromFile(app_path & "\icons\NUM\SEP.png")
-    Dim NUM11 = System.Drawing.Image.FromFile(app_path & "\icons\NUM\am.png")
-    Dim NUM12 = System.Drawing.Image.FromFile(app_path & "\icons\NUM\pm.png")
+    Dim NUM0 = System.Drawing.Image.FromFile(app_path & "/icons/NUM/0.png")
+    Dim NUM1 = System.Drawing.Image.FromFile(app_path & "/icons/NUM/1.png")
+    Dim NUM2 = System.Drawing.Image.FromFile(app_path & "/icons/NUM/2.png")
+    Dim NUM3 = System.Drawing.Image.FromFile(app_path & "/icons/NUM/3.png")
+    Dim NUM4 = System.Drawing.Image.FromFile(app_path & "/icons/NUM/4.png")
+    Dim NUM5 = System.Drawing.Image.FromFile(app_path & "/icons/NUM/5.png")
+    Dim NUM6 = System.Drawing.Image.FromFile(app_path & "/icons/NUM/6.png")
+    Dim NUM7 = System.Drawing.Image.FromFile(app_path & "/icons/NUM/7.png")
+    Dim NUM8 = System.Drawing.Image.FromFile(app_path & "/icons/NUM/8.png")
+    Dim NUM9 = System.Drawing.Image.FromFile(app_path & "/icons/NUM/9.png")
+    Dim NUM10 = System.Drawing.Image.FromFile(app_path & "/icons/NUM/SEP.png")
+    Dim NUM11 = System.Drawing.Image.FromFile(app_path & "/icons/NUM/am.png")
+    Dim NUM12 = System.Drawing.Image.FromFile(app_path & "/icons/NUM/pm.png")
     Dim NUMARR(12) As System.Drawing.Image
 
     ''' <summary>
@@ -147,8 +147,10 @@ Public Class Form1
         End If
         If demo = True Then
             displayDemoSplashScreen()
-            ' The clock stays disabled until the splash form raises demoOnly.
-            Me.Enabled = False
+            ' The clock stays disabled until the splash form raises demoOnly. It is disabled once Load
+            ' is over: Mono applies an Enabled set during Load to the main window itself, and never
+            ' enables that window again.
+            Me.BeginInvoke(New MethodInvoker(Sub() Me.Enabled = False))
         Else
             Me.Enabled = True
             Me.Activate()
@@ -229,8 +231,8 @@ Public Class Form1
         PictureBox7.Image = NUMARR(Now.Minute Mod 10)
         PictureBox6.Image = NUMARR(Int(Now.Minute / 10))
         Dim hour
-        ' AM/PM is taken from the end of the culture-formatted Now string, not from Now.Hour.
-        If Now.ToString.EndsWith("PM") Then
+        ' AM/PM is taken from Now.Hour: 12 and later is PM.
+        If Now.Hour >= 12 Then
             PictureBox11.Image = NUMARR(12)
             If Now.Hour > 12 Then
                 hour = (Now.Hour - 12)
@@ -301,7 +303,7 @@ Public Class Form1
                     Case 11, 23
                         sValue = ("12").ToString
                 End Select
-                AxWindowsMediaPlayer1.URL = Application.StartupPath & "\chime\" & sValue & ".wma"
+                AxWindowsMediaPlayer1.URL = Application.StartupPath & "/chime/" & sValue & ".wma"
                 AxWindowsMediaPlayer1.Ctlcontrols.play()
             End If
         End If
@@ -334,14 +336,13 @@ Public Class Form1
     Public Sub PlayAudioAlarm()
         ' Swaps the "Default Sound" label for the bundled MIDI path in memory.
         If option10 = "Default Sound" Then
-            option10 = Application.StartupPath & "\chime\alarm.mid"
+            option10 = Application.StartupPath & "/chime/alarm.mid"
         End If
-        ' The file extension picks the player, and other extensions play nothing. EndsWith is
-        ' case-sensitive, so ".MP3" matches nothing.
-        If (option10.EndsWith("wma") Or option10.EndsWith("mp3") Or option10.EndsWith("wav") Or option10.EndsWith("mid")) Then
+        ' The file extension, in any case, picks the player, and other extensions play nothing.
+        If (LCase(option10).EndsWith("wma") Or LCase(option10).EndsWith("mp3") Or LCase(option10).EndsWith("wav") Or LCase(option10).EndsWith("mid")) Then
             AxWindowsMediaPlayer2.URL = option10
             AxWindowsMediaPlayer2.Ctlcontrols.play()
-        ElseIf (option10.EndsWith("rm") Or option10.EndsWith("ram")) Then
+        ElseIf (LCase(option10).EndsWith("rm") Or LCase(option10).EndsWith("ram")) Then
             AxRealAudio2.AutoStart = True
             AxRealAudio2.Source = option10
         End If
@@ -514,7 +515,7 @@ Public Class Form1
             Case 3
                 Return "Wednesday"
             Case 4
-                Return "Thrusday"
+                Return "Thursday"
             Case 5
                 Return "Friday"
             Case 6
@@ -595,7 +596,7 @@ Public Class Form1
         Dim regKey As RegistryKey
         ' The key is opened writable (True) so that SetValue is allowed.
         regKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
-        regKey.SetValue("TorraVex Clock", Application.StartupPath & "\AWS_Clock.exe")
+        regKey.SetValue("TorraVex Clock", Application.StartupPath & "/AWS_Clock.exe")
     End Sub
     Private Sub cancelAutoStart()
         Dim regKey As RegistryKey

@@ -1,0 +1,8 @@
+''' <summary>
+''' The alarm window, shown by Form1.playVisAlarm when the alarm goes off.
+''' </summary>
+Public Class Form6
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Me.Close()
+    End Sub
+End Class
