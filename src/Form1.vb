@@ -405,6 +405,14 @@ Public Class Form1
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         Me.Close()
     End Sub
+    ''' <summary>
+    ''' The demo closes the clock while it is disabled (the splash, the expiry message). Mono
+    ''' ignores Close on a disabled form, so it is enabled first.
+    ''' </summary>
+    Public Shadows Sub Close()
+        Me.Enabled = True
+        MyBase.Close()
+    End Sub
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
         ToggleVerseSection()
     End Sub

@@ -28,14 +28,14 @@ Partial Class Form2
         '
         Me.Label1.Location = New System.Drawing.Point(12, 12)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(296, 64)
+        Me.Label1.Size = New System.Drawing.Size(296, 52)
         Me.Label1.TabIndex = 0
         Me.Label1.Text = "This is the demo version of the clock." & vbLf & vbLf & "Once started, it runs for 30 minutes and then closes."
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(100, 84)
+        Me.Button1.Location = New System.Drawing.Point(100, 70)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(120, 25)
         Me.Button1.TabIndex = 1
@@ -43,7 +43,7 @@ Partial Class Form2
         '
         'Form2
         '
-        Me.ClientSize = New System.Drawing.Size(320, 121)
+        Me.ClientSize = New System.Drawing.Size(320, 107)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Button1)

@@ -53,6 +53,7 @@ Public Class ClockTests
 
         Assert.Equal(IconColour("resurrection.gif"), Colour(clock.PictureBox4.Image))
         Assert.Equal(1.0, clock.Opacity)
+        ' Top right (Width - 171), moved 175 to the left when the verse panel opens.
         Assert.Equal(New Point(Screen.PrimaryScreen.Bounds.Width - 346, 10), clock.Location)
         Assert.False(clock.TopMost)
         Assert.Equal(New Size(350, 217), clock.Size)
@@ -244,11 +245,9 @@ Public Class ClockTests
     End Sub
 
     <Fact>
-    Public Sub Exit_FromTheTrayMenuEndsTheClock()
+    Public Sub Exit_FromTheTrayMenuEndsTheClockEvenDuringTheDemoSplash()
         Dim clock = StartClock()
-
-        ' Mono ignores Close on a window that Enabled = False reached, as the demo's does here.
-        Application.OpenForms.OfType(Of Form2)().Single().Button1.PerformClick()
+        Assert.False(clock.Enabled)
 
         clock.MenuItem2.PerformClick()
 
