@@ -8,8 +8,9 @@ Imports Microsoft.Win32
 
 ''' <summary>
 ''' Each test starts Form1 as the program does (the shipped Settings row is a demo that shows the
-''' verse and the date) and works it through its own buttons, tray menu and settings window. The
-''' Settings row is put back and every window closed after each test.
+''' verse and the date) and works it through its tray menu, its settings window and the calls that
+''' its buttons and timers make. The Settings row is put back and every window closed after each
+''' test.
 ''' </summary>
 Public Class ClockTests
     Implements IDisposable
