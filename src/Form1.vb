@@ -339,10 +339,11 @@ Public Class Form1
             option10 = Application.StartupPath & "/chime/alarm.mid"
         End If
         ' The file extension, in any case, picks the player, and other extensions play nothing.
-        If (LCase(option10).EndsWith("wma") Or LCase(option10).EndsWith("mp3") Or LCase(option10).EndsWith("wav") Or LCase(option10).EndsWith("mid")) Then
+        Dim soundFile = LCase(option10)
+        If (soundFile.EndsWith("wma") Or soundFile.EndsWith("mp3") Or soundFile.EndsWith("wav") Or soundFile.EndsWith("mid")) Then
             AxWindowsMediaPlayer2.URL = option10
             AxWindowsMediaPlayer2.Ctlcontrols.play()
-        ElseIf (LCase(option10).EndsWith("rm") Or LCase(option10).EndsWith("ram")) Then
+        ElseIf (soundFile.EndsWith("rm") Or soundFile.EndsWith("ram")) Then
             AxRealAudio2.AutoStart = True
             AxRealAudio2.Source = option10
         End If
