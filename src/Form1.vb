@@ -168,6 +168,10 @@ Public Class Form1
         End Try
 
         'Create Time and Chiming Event Handler and start them
+        ' The handlers change controls, so their ticks run on this form's thread.
+        t.SynchronizingObject = Me
+        hourlyT.SynchronizingObject = Me
+        AlarmTimer.SynchronizingObject = Me
         AddHandler t.Elapsed, New ElapsedEventHandler(AddressOf TimerFired)
         AddHandler hourlyT.Elapsed, New ElapsedEventHandler(AddressOf HourlyTimerFired)
         AddHandler AlarmTimer.Elapsed, New ElapsedEventHandler(AddressOf AlarmTimerFired)
@@ -606,6 +610,7 @@ Public Class Form1
         ' The key is opened writable (True) so that SetValue is allowed.
         regKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
         regKey.SetValue("TorraVex Clock", Application.StartupPath & "/AWS_Clock.exe")
+        regKey.Close()
     End Sub
     Private Sub cancelAutoStart()
         Dim regKey As RegistryKey
@@ -615,6 +620,7 @@ Public Class Form1
         If Not regKey.GetValue("TorraVex Clock") = "" Then
             regKey.DeleteValue("TorraVex Clock")
         End If
+        regKey.Close()
     End Sub
     Private Sub settingFrm_OkButtonClicked(ByVal first As Boolean, ByVal second As Boolean, ByVal third As Integer, ByVal forth As Integer, ByVal fifth As Boolean, ByVal sixth As Boolean, ByVal seventh As Integer, ByVal eighth As String, ByVal ninth As Integer, ByVal tenth As String) Handles settingFrm.OkButtonClicked
         'Save the data in our database
@@ -638,8 +644,11 @@ Public Class Form1
         ' ExecuteNonQuery needs an open connection, unlike DataAdapter.Fill, which opens and
         ' closes it itself.
         oleCmd.Connection.Open()
-        oleCmd.ExecuteNonQuery()
-        oleCmd.Connection.Close()
+        Try
+            oleCmd.ExecuteNonQuery()
+        Finally
+            oleCmd.Connection.Close()
+        End Try
         ' option1 decides whether the program is listed under the current user's Run key, so it
         ' starts with Windows.
         If first = True Then
@@ -652,6 +661,7 @@ Public Class Form1
             StartAlarm(option8)
             PictureBox16.Image = Img_alarm_on
         Else
+            AlarmTimer.Enabled = False
             PictureBox16.Image = Img_alarm_off
         End If
     End Sub

@@ -89,6 +89,13 @@ Public Class ClockTests
         Assert.Same(numbers(If(Now.Hour >= 12, 12, 11)), clock.PictureBox11.Image)
         Assert.Same(numbers(hour \ 10), clock.PictureBox1.Image)
         Assert.Same(numbers(hour Mod 10), clock.PictureBox3.Image)
+
+        ' The ticks wait for the form's thread: none changes a digit while that thread sleeps.
+        clock.PictureBox10.Image = Nothing
+        Thread.Sleep(1500)
+        Assert.Null(clock.PictureBox10.Image)
+        Application.DoEvents()
+        Assert.NotNull(clock.PictureBox10.Image)
     End Sub
 
     <Fact>
@@ -225,6 +232,8 @@ Public Class ClockTests
 
         Assert.True(alarmShown)
         Assert.Empty(Application.OpenForms.OfType(Of Form6)().Where(Function(alarm) alarm.Visible))
+        ' The alarm's ticks, which open this window, run on the clock's thread.
+        Assert.Same(clock, CType(GetType(Form1).GetField("AlarmTimer", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(clock), System.Timers.Timer).SynchronizingObject)
     End Sub
 
     <Fact>
