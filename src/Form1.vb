@@ -81,7 +81,7 @@ Public Class Form1
     ''' Runs once on Load. Settings must be read first, because every step after it uses the option
     ''' fields.
     ''' </summary>
-    Private Sub Form1_Paint(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Load settings from database
         initFromDB()
