@@ -283,29 +283,29 @@ Public Class Form1
                 ' "1"; at 11:59 or 23:59 it plays "12".
                 Select Case Now.Hour
                     Case 0, 12
-                        sValue = ("1").ToString
+                        sValue = 1
                     Case 1, 13
-                        sValue = ("2").ToString
+                        sValue = 2
                     Case 2, 14
-                        sValue = ("3").ToString
+                        sValue = 3
                     Case 3, 15
-                        sValue = ("4").ToString
+                        sValue = 4
                     Case 4, 16
-                        sValue = ("5").ToString
+                        sValue = 5
                     Case 5, 17
-                        sValue = ("6").ToString
+                        sValue = 6
                     Case 6, 18
-                        sValue = ("7").ToString
+                        sValue = 7
                     Case 7, 19
-                        sValue = ("8").ToString
+                        sValue = 8
                     Case 8, 20
-                        sValue = ("9").ToString
+                        sValue = 9
                     Case 9, 21
-                        sValue = ("10").ToString
+                        sValue = 10
                     Case 10, 22
-                        sValue = ("11").ToString
+                        sValue = 11
                     Case 11, 23
-                        sValue = ("12").ToString
+                        sValue = 12
                 End Select
                 AxWindowsMediaPlayer1.URL = Application.StartupPath & "/chime/" & sValue & ".wma"
                 AxWindowsMediaPlayer1.Ctlcontrols.play()
