@@ -32,7 +32,7 @@ Public Class Form1
     'Alarm Form
     Dim AlarmFrm As Form6
     'Time Event Handler Variable
-    Public t As New System.Timers.Timer(1000)
+    Public clockTimer As New System.Timers.Timer(1000)
     Dim hourlyT As New System.Timers.Timer(1000)
     Dim AlarmTimer As New System.Timers.Timer(1000)
     Dim demoTimer As New System.Timers.Timer(1800000) '30 minutes
@@ -169,13 +169,13 @@ Public Class Form1
 
         'Create Time and Chiming Event Handler and start them
         ' The handlers change controls, so their ticks run on this form's thread.
-        t.SynchronizingObject = Me
+        clockTimer.SynchronizingObject = Me
         hourlyT.SynchronizingObject = Me
         AlarmTimer.SynchronizingObject = Me
-        AddHandler t.Elapsed, New ElapsedEventHandler(AddressOf TimerFired)
+        AddHandler clockTimer.Elapsed, New ElapsedEventHandler(AddressOf TimerFired)
         AddHandler hourlyT.Elapsed, New ElapsedEventHandler(AddressOf HourlyTimerFired)
         AddHandler AlarmTimer.Elapsed, New ElapsedEventHandler(AddressOf AlarmTimerFired)
-        t.Enabled = True
+        clockTimer.Enabled = True
         hourlyT.Enabled = True
         AxWindowsMediaPlayer1.Visible = False
         AxWindowsMediaPlayer1.settings.autoStart = False
